@@ -149,13 +149,6 @@ Public Class Main
             End Try
         End If
     End Sub
-    Private Sub SendSMSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sendInstantSMS.Show()
-    End Sub
-
-    Private Sub USSDToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        USSD.Show()
-    End Sub
     Private Function PortCheck() As Boolean
         For Each strPort As String In IO.Ports.SerialPort.GetPortNames()
             If strPort = rs485Port Then
@@ -178,18 +171,6 @@ Public Class Main
 
     Private Sub SettingToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingToolStripMenuItem.Click
         FrmSetting.Show()
-    End Sub
-
-    Private Sub SendSMSToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        sendInstantSMS.Show()
-    End Sub
-
-    Private Sub USSDToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        USSD.Show()
-    End Sub
-
-    Private Sub SMSLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FrmSMSlog.Show()
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
@@ -391,7 +372,7 @@ Public Class Main
         Dim myboardid As Integer
         Dim blink As Boolean
         blink = My.Settings.master
-        update_alarm()
+        refreshalarm.update_alarm()
         refesh_alarm_icon()
         If general_alarm Or general_outsource_alarm Then
             Cbutton1.BackgroundImage = My.Resources.alarmimages
@@ -848,6 +829,34 @@ Public Class Main
         saveAlarm_log()
     End Sub
     ''' <summary>
+    ''' Reads the out-source alarm file written by the trap receiver: one trap a line, the seven
+    ''' alarm_trap fields in order separated by "%". A trap at level alarm_clr clears that alarm,
+    ''' any other raises it. The file is deleted once read, so each trap is handled once.
+    ''' </summary>
+    Public Sub readAlarmSource(ByVal path As String)
+        If path = "" OrElse Not System.IO.File.Exists(path) Then Exit Sub
+        Dim lines() As String = System.IO.File.ReadAllLines(path)
+        System.IO.File.Delete(path)
+        For Each line As String In lines
+            Dim rData() As String = line.Split("%")
+            If rData.Length >= 7 Then
+                trap_alarm.device_name = rData(0)
+                trap_alarm.device_ip = rData(1)
+                trap_alarm.alarm_content = rData(2)
+                trap_alarm.id_alarm = rData(3)
+                trap_alarm.start_time = rData(4)
+                trap_alarm.alarm_source = rData(5)
+                trap_alarm.alarm_level = rData(6)
+                If trap_alarm.alarm_level = alarm_clr Then
+                    delete_alarm(trap_alarm.device_ip, trap_alarm.id_alarm)
+                Else
+                    add_alarm_active(0, trap_alarm.device_name, trap_alarm.device_ip, trap_alarm.alarm_content, trap_alarm.id_alarm, trap_alarm.start_time, trap_alarm.alarm_source, trap_alarm.alarm_level)
+                End If
+            End If
+        Next
+        new_file_alarm = True
+    End Sub
+    ''' <summary>
     ''' An alarm counts as a duplicate when both IP (column 2) and content (column 3) match;
     ''' my_state is False when the list is empty. Column layout: 0 series, 1 name, 2 IP, 3 content,
     ''' 4 id, 5 start, 6 source, 7 level. The series argument is overwritten by auto_serials.
@@ -957,7 +966,20 @@ Public Class Main
     End Sub
 
     Private Sub DisableAlarmToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableAlarmToolStripMenuItem.Click
+        set_icon_alarm_state("Disable")
+    End Sub
 
+    Private Sub EnableAlarmToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableAlarmToolStripMenuItem.Click
+        set_icon_alarm_state("Enable")
+    End Sub
+
+    ''' <summary>
+    ''' Icons keep FrmDevices row order, so the selected icon's index is its FrmDevices row.
+    ''' </summary>
+    Private Sub set_icon_alarm_state(ByVal state As String)
+        If ListView1.SelectedIndices.Count = 0 Then Exit Sub
+        FrmDevices.ListView1.Items(ListView1.SelectedIndices(0)).SubItems(4).Text = state
+        FrmDevices.saveDevice()
     End Sub
 
     Private Sub SắXếpTheoZoneToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SắXếpTheoZoneToolStripMenuItem.Click
