@@ -1,0 +1,39 @@
+Public Class StartTests
+    <Fact>
+    Sub Start_LoadsSitesDevicesAndAlarmLog()
+        Reset(SITE, DEVICE, "1%Door%Door open%1/1/2026%...%No%" + vbCrLf)
+        Run(Sub()
+                Dim m = Forms.Main
+                m.Show()
+                Assert.Equal("ALARMPro V2.0", m.Text)
+                Assert.Equal("Door", m.ListView1.Items(0).Text)
+                Assert.Equal("Door open", m.ListView2.Items(0).SubItems(2).Text)
+                Assert.Equal(Color.Yellow, m.ListView2.Items(0).BackColor)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Exit_SavesTheAlarmLog()
+        Reset(SITE, DEVICE)
+        Run(Sub()
+                Forms.Main.Show()
+                Forms.Main.add_alarm_log("Door", "Door open", "1/1/2026", "...")
+                Forms.Main.saveAlarm_log()
+            End Sub)
+        Assert.Equal("1%Door%Door open%1/1/2026%...%No%", File.ReadAllText(ConfigPath("history_alarm.dat")).Trim())
+    End Sub
+
+    <Fact>
+    Sub About_ShowsNameAndCloses()
+        Reset()
+        Run(Sub()
+                Forms.Main.Show()
+                Forms.Main.AboutToolStripMenuItem.PerformClick()
+                Dim a = Forms.about
+                Assert.True(a.Visible)
+                Assert.Equal("ALARMPro V2.0", a.Label1.Text)
+                a.Button1.PerformClick()
+                Assert.True(a.IsDisposed)
+            End Sub)
+    End Sub
+End Class
