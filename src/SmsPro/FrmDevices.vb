@@ -14,7 +14,7 @@ Public Class FrmDevices
         Dim sitesName As String
         Dim portId As Integer
         Dim denable As String
-        Dim dStatus As String = "Chưa kết nối"
+        Dim dStatus As String = Main.not_connect
         Dim dTypes As String
         Dim SMSnotes As String = ""
         Dim dtrun As Boolean = False

@@ -54,8 +54,13 @@ Public Class FormsTests
                 f.TextBox3.Text = "Door open"
                 f.Button1.PerformClick()
                 Assert.Equal("Door", Forms.Main.ListView1.Items(0).Text)
+                ' A device added while the program runs takes alarms from the next board answer.
+                Forms.Main.inputdata(0) = 7
+                Forms.Main.inputbutton(1) = 1
+                refreshalarm.update_alarm()
+                Assert.Equal("Alarm Active", f.ListView1.Items(0).SubItems(5).Text)
             End Sub)
-        Assert.Equal("1/Door/Site A/1/Enable/Chưa kết nối/0/AC/Door open/0/", File.ReadAllText(ConfigPath("Devices.dat")).Trim())
+        Assert.Equal("1/Door/Site A/1/Enable/Disconnected/0/AC/Door open/0/", File.ReadAllText(ConfigPath("Devices.dat")).Trim())
     End Sub
 
     <Fact>
