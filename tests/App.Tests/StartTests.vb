@@ -24,11 +24,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub About_ShowsNameAndCloses()
+    Sub Menus_OpenEachForm_AboutShowsNameAndCloses()
         Reset()
         Run(Sub()
-                Forms.Main.Show()
-                Forms.Main.AboutToolStripMenuItem.PerformClick()
+                Dim m = Forms.Main
+                m.Show()
+                m.SettingToolStripMenuItem.PerformClick()
+                Assert.True(Forms.FrmSetting.Visible)
+                m.NodeManagerToolStripMenuItem.PerformClick()
+                Assert.True(Forms.Frm_Sites.Visible)
+                m.AlarmDefiniToolStripMenuItem.PerformClick()
+                Assert.True(Forms.FrmDevices.Visible)
+                m.PriorityAlarmTableToolStripMenuItem1.PerformClick()
+                Assert.True(Forms.PriorityAlarmTable.Visible)
+                m.OparatorManagerToolStripMenuItem.PerformClick()
+                Assert.True(Forms.FrmOperator.Visible)
+                m.AboutToolStripMenuItem.PerformClick()
                 Dim a = Forms.about
                 Assert.True(a.Visible)
                 Assert.Equal("ALARMPro V2.0", a.Label1.Text)
