@@ -698,7 +698,6 @@ Partial Class Main
         Me.ListView2.GridLines = True
         Me.ListView2.HideSelection = False
         Me.ListView2.HoverSelection = True
-        Me.ListView2.LabelEdit = True
         Me.ListView2.Location = New System.Drawing.Point(3, 3)
         Me.ListView2.Name = "ListView2"
         Me.ListView2.RightToLeft = System.Windows.Forms.RightToLeft.No

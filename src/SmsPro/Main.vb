@@ -163,10 +163,19 @@ Public Class Main
         result = MessageBox.Show("Bạn có đồng ý thóat ứng dụng?", "Thông báo", MessageBoxButtons.OKCancel)
         If result = Windows.Forms.DialogResult.Cancel Then
         ElseIf result = Windows.Forms.DialogResult.OK Then
-            ' Saves the history first, because Application.Exit does not write it.
-            saveAlarm_log()
-            System.Windows.Forms.Application.Exit()
+            exit_program()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Saves the history first, because Application.Exit does not write it. FrmDevices is closed
+    ''' (it saves the devices) while Main still stands, because Mono's Application.Exit closes
+    ''' Main before it raises FrmDevices' FormClosing.
+    ''' </summary>
+    Public Sub exit_program()
+        saveAlarm_log()
+        FrmDevices.Close()
+        System.Windows.Forms.Application.Exit()
     End Sub
 
     Private Sub SettingToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingToolStripMenuItem.Click

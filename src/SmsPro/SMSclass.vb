@@ -27,7 +27,8 @@ Public Class SMSclass
             Main.SMSPort.Write("AT+CMGS=""" + number + """" + vbCr)
             read_reply(">")
             Main.SMSPort.Write(content + Chr(26))
-            status = read_reply("OK").Trim
+            ' A ListView cell shows nothing under Mono when its text holds line breaks.
+            status = String.Join(" ", read_reply("OK").Split(New Char() {vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
         Catch ex As Exception
             status = ex.Message
         End Try

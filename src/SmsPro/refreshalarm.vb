@@ -89,7 +89,9 @@ Public Class refreshalarm
         ' "Disconnected" even if it was just updated.
         For i = 0 To FrmDevices.ListView1.Items.Count - 1
             sitename_inlistview = FrmDevices.ListView1.Items(i).SubItems(2).Text
-            sitenumber = Frm_Sites.get_site_ID(sitename_inlistview)
+            ' A site that is no longer in the list reads as board 0, which no site may have, so its
+            ' devices time out as for a board that does not answer.
+            sitenumber = Val(Frm_Sites.get_site_ID(sitename_inlistview))
             If Main.timeout_xboard(sitenumber) = 0 Then
                 FrmDevices.ListView1.Items(i).SubItems(5).Text = "Disconnected"
             End If

@@ -38,7 +38,7 @@ Public Class DeviceTests
         Assert.Equal("0901" + vbTab + "Alarm Active: Door_Door open", File.ReadAllText(DevicePath("outbox.txt")).Trim())
         Run(Sub()
                 Assert.Equal("0901", Forms.Main.ListView4.Items(0).SubItems(2).Text)
-                Assert.EndsWith("OK", Forms.Main.ListView4.Items(0).SubItems(3).Text)
+                Assert.Matches("^\+CMGS: [0-9]+ OK$", Forms.Main.ListView4.Items(0).SubItems(3).Text)
             End Sub)
     End Sub
 End Class

@@ -48,6 +48,19 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Sub UpdateAlarm_DeviceOfADeletedSite_TimesOutAsDisconnected()
+        Reset(devices:=DEVICE)
+        Run(Sub()
+                Dim m = Forms.Main
+                m.Show()
+                Forms.FrmDevices.ListView1.Items(0).SubItems(5).Text = "Alarm Active"
+                m.timeout_xboard(0) = 0
+                BoardAnswers(1)
+                Assert.Equal("Disconnected", Status())
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub ReadAlarmSource_NormalTrapClearsIntoTheLog_MissingFileDoesNothing()
         Reset(SITE, DEVICE)
         Dim source = Path.Combine(Path.GetTempPath(), "alarm-clear.txt")

@@ -12,15 +12,23 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The steps after the confirmation, with Main the loop's main form and FrmDevices open as
+    ''' Main_Load leaves it.
+    ''' </summary>
     <Fact>
-    Sub Exit_SavesTheAlarmLog()
+    Sub Exit_SavesTheAlarmLogAndDevicesAndEndsTheProgram()
         Reset(SITE, DEVICE)
         Run(Sub()
                 Forms.Main.Show()
+                loopContext.MainForm = Forms.Main
                 Forms.Main.add_alarm_log("Door", "Door open", "1/1/2026", "...")
-                Forms.Main.saveAlarm_log()
+                Forms.FrmDevices.ListView1.Items(0).SubItems(4).Text = "Disable"
+                Forms.Main.exit_program()
             End Sub)
+        Assert.True(MessageLoopEnds(5))
         Assert.Equal("1%Door%Door open%1/1/2026%...%No%", File.ReadAllText(ConfigPath("history_alarm.dat")).Trim())
+        Assert.Contains("/1/Disable/", File.ReadAllText(ConfigPath("Devices.dat")))
     End Sub
 
     <Fact>

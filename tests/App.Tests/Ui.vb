@@ -8,6 +8,9 @@ Imports System.Threading
 ''' </summary>
 Module Ui
     Private host As Form
+    Private loopThread As Thread
+    ''' <summary>The message loop's context; a test sets its MainForm as My.MyApplication does.</summary>
+    Public loopContext As ApplicationContext
 
     ''' <summary>The program's default form instances (My.Forms), as its own code uses them.</summary>
     ReadOnly Property Forms As Global.My.MyProject.MyForms
@@ -17,22 +20,29 @@ Module Ui
     End Property
 
     Sub Run(ByVal action As Action)
-        If host Is Nothing Then
+        ' Started again after a test that ends the message loop, as the program's Exit does.
+        If loopThread Is Nothing OrElse Not loopThread.IsAlive Then
             Dim ready As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
                                     host = New Form()
                                     host.CreateControl()
                                     Dim h = host.Handle
+                                    loopContext = New ApplicationContext()
                                     ready.Set()
-                                    Application.Run()
+                                    Application.Run(loopContext)
                                 End Sub)
             t.IsBackground = True
             t.SetApartmentState(ApartmentState.STA)
             t.Start()
             ready.WaitOne()
+            loopThread = t
         End If
         host.Invoke(action)
     End Sub
+
+    Function MessageLoopEnds(ByVal seconds As Integer) As Boolean
+        Return loopThread.Join(seconds * 1000)
+    End Function
 
     ''' <summary>Polls on the UI thread until the condition holds or the seconds pass.</summary>
     Function WaitFor(ByVal condition As Func(Of Boolean), ByVal seconds As Integer) As Boolean
