@@ -29,7 +29,7 @@ Public Class FrmDevices
             id = ListView1.Items.Count + 1
 
             For i = 0 To ListView1.Items.Count - 1
-                If ListView1.Items(i).SubItems(1).Text = Me.ComboBox2.Text Then
+                If ListView1.Items(i).SubItems(2).Text = Me.ComboBox1.Text And ListView1.Items(i).SubItems(3).Text = Me.ComboBox2.Text Then
                     dtrun = True
                     MessageBox.Show(" lỗi trùng tên Port ID")
                     Exit For
@@ -40,7 +40,7 @@ Public Class FrmDevices
 
             ' A missing site or empty SMS text makes the add do nothing, without a message.
             If dtrun = False And Me.ComboBox1.Text.Length >= 1 And TextBox3.TextLength >= 1 Then
-                If (Me.ComboBox2.Text.IsNormalized) = True Then
+                If IsNumeric(Me.ComboBox2.Text) Then
                     ten = Me.TextBox1.Text
                     sitesName = Me.ComboBox1.Text
                     portId = CInt(ComboBox2.Text)
@@ -68,23 +68,23 @@ Public Class FrmDevices
     End Sub
 
     Private Sub load_ds_site()
-        Dim sRead As New StreamReader(Application.StartupPath + Main.path_Sites)
-        Dim sline As String = ""
-        Do
-            sline = sRead.ReadLine()
-            If sline Is Nothing Then
-            Else
-                Dim asData() As String = Split(sline, "/")
-                ' Each site line needs at least three slash-separated fields; the second is the
-                ' name put in the list.
-                If asData(2) Is Nothing Then
+        Using sRead As New StreamReader(Application.StartupPath + Main.path_Sites)
+            Dim sline As String = ""
+            Do
+                sline = sRead.ReadLine()
+                If sline Is Nothing Then
                 Else
-                    ComboBox1.Items.Add(asData(1))
+                    Dim asData() As String = Split(sline, "/")
+                    ' A site line with fewer than three slash-separated fields is skipped; the second
+                    ' field is the name put in the list.
+                    If asData.Length < 3 Then
+                    Else
+                        ComboBox1.Items.Add(asData(1))
 
+                    End If
                 End If
-            End If
-        Loop Until sline Is Nothing
-        sRead.Close()
+            Loop Until sline Is Nothing
+        End Using
     End Sub
 
 
@@ -234,34 +234,37 @@ Public Class FrmDevices
         e.Graphics.FillRectangle(Brushes.SteelBlue, e.Bounds)
         Dim Font As Font = New Font("Arial", 8.0, FontStyle.Bold)
         e.Graphics.DrawString(e.Header.Text, Font, Brushes.White, e.Bounds, sf)
+        Font.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Function adddevice(ByVal series As Integer, ByVal DeviceName As String, ByVal Sites As String, ByVal portID As Integer, ByVal EnableDevice As String, ByVal statusDev As String, ByVal device_type As String, ByVal SMSnote As String)
         Dim lsvRow As New ListViewItem
 
         For Each item As ListViewItem In Me.ListView1.Items
-            If CStr(item.SubItems(1).Text) = portID.ToString Then
+            If CStr(item.SubItems(2).Text) = CStr(Sites) And CStr(item.SubItems(3).Text) = portID.ToString Then
                 Beep()
                 MessageBox.Show("Trùng ID:")
                 Return adddevice
             End If
-            If CStr(item.SubItems(2).Text) = CStr(DeviceName) Then
+            If CStr(item.SubItems(1).Text) = CStr(DeviceName) Then
                 Beep()
                 MessageBox.Show("Trùng Tên Node:")
                 Return adddevice
             End If
         Next
         ' Column order: serial, name, site, port, enable, status, remote loop, type, SMS text,
-        ' out-source flag.
+        ' out-source flag. "/" is stripped from the typed texts because it separates the fields in
+        ' Devices.dat.
         lsvRow = ListView1.Items.Add(series.ToString, 0)
-        lsvRow.SubItems.Add(DeviceName.Replace(",", ""))
+        lsvRow.SubItems.Add(DeviceName.Replace(",", "").Replace("/", ""))
         lsvRow.SubItems.Add(Sites.Replace(",", ""))
         lsvRow.SubItems.Add(portID.ToString)
         lsvRow.SubItems.Add(EnableDevice.Replace(",", ""))
         lsvRow.SubItems.Add(statusDev.Replace(",", ""))
         lsvRow.SubItems.Add("0")
         lsvRow.SubItems.Add(device_type.Replace(",", ""))
-        lsvRow.SubItems.Add(SMSnote.Replace(",", ""))
+        lsvRow.SubItems.Add(SMSnote.Replace(",", "").Replace("/", ""))
         lsvRow.SubItems.Add("0")
         saveDevice()
 
@@ -305,9 +308,10 @@ Public Class FrmDevices
     End Function
     ' get tên số thiết bị theo địa chỉ IP device
     Public Function get_device_ip(ByVal ip_device As String)
-        ' Matches column 10 against the IP and returns the name of the first such row, or "".
+        ' Matches column 10 against the IP and returns the name of the first such row, or "". A row
+        ' without column 10 (adddevice writes none) matches nothing.
         For i = 0 To Me.ListView1.Items.Count - 1
-            If CStr(ListView1.Items(i).SubItems(10).Text) = CStr(ip_device) Then
+            If ListView1.Items(i).SubItems.Count > 10 AndAlso CStr(ListView1.Items(i).SubItems(10).Text) = CStr(ip_device) Then
                 Return CStr(ListView1.Items(i).SubItems(1).Text)
             End If
         Next i

@@ -30,15 +30,17 @@ Public Class Frm_Sites
         Dim headerFont As Font = New Font("Arial", 8, FontStyle.Bold)
 
         e.Graphics.DrawString(e.Header.Text, headerFont, Brushes.White, e.Bounds, centerSF)
+        headerFont.Dispose()
+        centerSF.Dispose()
 
     End Sub
     ''' <summary>
     ''' Strips "/" from the text fields because "/" separates fields in the saved file. The serial
-    ''' is the row count before adding, so the first row gets 0. Saves the whole list after adding.
+    ''' is one past the row count, as site_serials numbers rows from 1. Saves the whole list after adding.
     ''' </summary>
     Private Function AddSite(ByVal nodename As String, ByVal nodeID As Integer, ByVal nodetype As String, ByVal note As String)
         Dim _listview_item As New ListViewItem 'bien luu dong Listview 
-        Dim number_row As Integer = ListView1.Items.Count
+        Dim number_row As Integer = ListView1.Items.Count + 1
         _listview_item = ListView1.Items.Add(number_row.ToString, 0) 'them dong vao ListView
 
         _listview_item.SubItems.Add(nodename.Replace("/", ""))
@@ -67,9 +69,12 @@ Public Class Frm_Sites
         Dim nodeID As Integer
         Dim nodetype As String
         Dim note As String = ""
-        ' Only an empty box or the exact text "0" is rejected here.
+        ' An empty box, the exact text "0" and an ID that is not a board address (a whole number
+        ' from 1 to 255) are rejected here.
         If TextBox2.Text = "0" Or TextBox2.Text = "" Then
             MessageBox.Show("Node ID phải khác 0")
+        ElseIf Not Integer.TryParse(TextBox2.Text, nodeID) OrElse nodeID < 1 OrElse nodeID > 255 Then
+            MessageBox.Show("Node ID phải là số nguyên từ 1 đến 255")
         ElseIf (TextBox3.Text = "") Then
             MessageBox.Show("Nhập đầy đủ thông tin mô tả")
         ElseIf TextBox1.Text = "" Then

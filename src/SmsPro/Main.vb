@@ -193,21 +193,21 @@ Public Class Main
     ''' </summary>
     Public Sub load_icon_list()
         ' doc thong tin node o Devices vao Listview1 (chuyen qua dang Icon)
-        Dim _reader As New System.IO.StreamReader(Application.StartupPath + path_Devices)
-        Dim count As Integer = 0
-        ListView1.Clear()
-        Dim temp_str As String = ""
-        While Not _reader.EndOfStream
-            temp_str = _reader.ReadLine()
-            Dim rData() = temp_str.Split("/")
-            Dim myitem As New ListViewItem(rData(0))
-            If Not rData(2) Is Nothing Then
-                ListView1.Items.Add(rData(1))
-                ListView1.Items.Item(count).ImageIndex = 0
-                count = count + 1
-            End If
-        End While
-        _reader.Close()
+        Using _reader As New System.IO.StreamReader(Application.StartupPath + path_Devices)
+            Dim count As Integer = 0
+            ListView1.Clear()
+            Dim temp_str As String = ""
+            While Not _reader.EndOfStream
+                temp_str = _reader.ReadLine()
+                Dim rData() = temp_str.Split("/")
+                Dim myitem As New ListViewItem(rData(0))
+                If Not rData(2) Is Nothing Then
+                    ListView1.Items.Add(rData(1))
+                    ListView1.Items.Item(count).ImageIndex = 0
+                    count = count + 1
+                End If
+            End While
+        End Using
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -236,7 +236,7 @@ Public Class Main
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Integer
-        For i = 0 To 254
+        For i = 0 To 255
             If timeout_xboard(i) > 0 Then timeout_xboard(i) -= 1
             If timeout_xboard(i) < 0 Then timeout_xboard(i) = 0
         Next
@@ -330,7 +330,7 @@ Public Class Main
         aa = False
         Try
             m_byteswritten = SerialPort1.Read(InComingBuffer, 0, x)
-            If (InComingBuffer.Length = 4) And ((InComingBuffer(1) = 204) Or (InComingBuffer(1) = 187)) Then
+            If (InComingBuffer.Length = 4) AndAlso ((InComingBuffer(1) = 204) Or (InComingBuffer(1) = 187)) Then
 
                 For i = 0 To 7
                     ' Shift binds tighter than And, so this is (byte >> i) And 1. Bit 0 lands in
@@ -593,7 +593,8 @@ Public Class Main
     End Sub
     ''' <summary>
     ''' Column layout: 0 series, 1 node, 2 alarm name, 3 start, 4 stop, 5 acknowledged ("No" when
-    ''' added). Commas are stripped because the TXT export uses commas as separators.
+    ''' added). Commas are stripped because the TXT export uses commas as separators, and "%" from
+    ''' the alarm name, the SMS text that may hold one, because the history file uses it.
     ''' </summary>
     Public Function add_alarm_log(ByVal ten_device As String, ByVal Ten_canhbao As String, ByVal start_time As String, ByVal stop_time As String)
         Dim device_type = ""
@@ -607,7 +608,7 @@ Public Class Main
         myitem = Me.ListView2.Items.Add(series.ToString, 0)
 
         myitem.SubItems.Add(ten_device.Replace(",", ""))
-        myitem.SubItems.Add(Ten_canhbao.ToString())
+        myitem.SubItems.Add(Ten_canhbao.Replace(",", "").Replace("%", ""))
         myitem.SubItems.Add(start_time.Replace(",", ""))
         myitem.SubItems.Add(stop_time.Replace(",", ""))
         myitem.SubItems.Add("No".Replace(",", ""))
@@ -686,6 +687,10 @@ Public Class Main
             If end_of_number = True Then
                 SMS_content = sms_alarm_content(sms_poiter_alarm_sended)
                 sms_poiter_alarm_sended += 1
+                ' Wraps where refreshalarm wraps sms_poiter_alarm_add, so slot 19999 is never read.
+                If (sms_poiter_alarm_sended < 19999) = False Then
+                    sms_poiter_alarm_sended = 0
+                End If
                 end_of_number = False
                 mobile_number_poiter = 0
             End If

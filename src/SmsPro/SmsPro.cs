@@ -142,11 +142,12 @@ namespace SmsPro
             if (proxy_url == "")
             {
                 WebRequest req = WebRequest.Create(url);
-                WebResponse resp = req.GetResponse();
-                StreamReader finalStream = new StreamReader(resp.GetResponseStream());
-
-                string res = finalStream.ReadToEnd();
-                return res;
+                using (WebResponse resp = req.GetResponse())
+                using (StreamReader finalStream = new StreamReader(resp.GetResponseStream()))
+                {
+                    string res = finalStream.ReadToEnd();
+                    return res;
+                }
             }
             else
             {
@@ -154,11 +155,12 @@ namespace SmsPro
                 proxyObject.Credentials = new NetworkCredential(proxyusername, proxypass);
                 WebRequest req = WebRequest.Create(url);
                 req.Proxy = proxyObject;
-                WebResponse resp = req.GetResponse();
-                StreamReader finalStream = new StreamReader(resp.GetResponseStream());
-
-                string res = finalStream.ReadToEnd();
-                return res;
+                using (WebResponse resp = req.GetResponse())
+                using (StreamReader finalStream = new StreamReader(resp.GetResponseStream()))
+                {
+                    string res = finalStream.ReadToEnd();
+                    return res;
+                }
             }
         }
         #endregion
@@ -176,10 +178,9 @@ namespace SmsPro
             url = url + "&action=0";
 
             WebRequest req = WebRequest.Create(url);
-            WebResponse resp = req.GetResponse();
-            StreamReader final_req = new StreamReader(resp.GetResponseStream());
-
-            return final_req.ReadToEnd();
+            using (WebResponse resp = req.GetResponse())
+            using (StreamReader final_req = new StreamReader(resp.GetResponseStream()))
+                return final_req.ReadToEnd();
 
         }
         #endregion
@@ -205,10 +206,9 @@ namespace SmsPro
             url = url + "&job_id=" + encode_param(job_id) + "&sch_date=" + encode_param(delivery_date) + "&action=2";
 
             WebRequest req = WebRequest.Create(url);
-            WebResponse resp = req.GetResponse();
-            StreamReader final_result = new StreamReader(resp.GetResponseStream());
-
-            return (final_result.ReadToEnd());
+            using (WebResponse resp = req.GetResponse())
+            using (StreamReader final_result = new StreamReader(resp.GetResponseStream()))
+                return (final_result.ReadToEnd());
 
         }
         #endregion
@@ -231,10 +231,9 @@ namespace SmsPro
             url = url + "&job_id=" + encode_param(job_id) + "&action=1";
 
             WebRequest req = WebRequest.Create(url);
-            WebResponse resp = req.GetResponse();
-            StreamReader result = new StreamReader(resp.GetResponseStream());
-
-            return (result.ReadToEnd());
+            using (WebResponse resp = req.GetResponse())
+            using (StreamReader result = new StreamReader(resp.GetResponseStream()))
+                return (result.ReadToEnd());
         }
         #endregion
 
@@ -255,10 +254,9 @@ namespace SmsPro
             url = url + "&job_id=" + encode_param(job_id) + "&action=0";
 
             WebRequest req = WebRequest.Create(url);
-            WebResponse resp = req.GetResponse();
-            StreamReader result = new StreamReader(resp.GetResponseStream());
-
-            return (result.ReadToEnd());
+            using (WebResponse resp = req.GetResponse())
+            using (StreamReader result = new StreamReader(resp.GetResponseStream()))
+                return (result.ReadToEnd());
         }
         #endregion
 
@@ -275,10 +273,9 @@ namespace SmsPro
             url = url + "&action=1";
 
             WebRequest req = WebRequest.Create(url);
-            WebResponse resp = req.GetResponse();
-            StreamReader result = new StreamReader(resp.GetResponseStream());
-
-            return (result.ReadToEnd());
+            using (WebResponse resp = req.GetResponse())
+            using (StreamReader result = new StreamReader(resp.GetResponseStream()))
+                return (result.ReadToEnd());
         }
         #endregion
     }

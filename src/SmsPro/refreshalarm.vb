@@ -60,7 +60,7 @@ Public Class refreshalarm
 
                             devicename1 = FrmDevices.get_device_name(sitename, temp_inputdata_in_int16)
                             alarmname1 = FrmDevices.get_alarm_name(sitename, temp_inputdata_in_int16)
-                            If alarmname1 <> "" Then
+                            If devicename1 <> "" Then
                                 Main.log_alarm_clear(devicename1, logtime)
                                 ' Recovery from "Disconnected" logs the clear but sends no SMS.
                                 If temp_status = "Alarm Active" Then

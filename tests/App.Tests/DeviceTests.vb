@@ -31,11 +31,14 @@ Public Class DeviceTests
         Settings.modemspeed = "9600"
         Run(Sub()
                 Forms.Main.Show()
-                Forms.Main.sms_alarm_content(0) = "Alarm Active: Door_Door open"
-                Forms.Main.SMS_counter = 1
+                ' The last slot before the queue wraps, where refreshalarm wraps its pointer, then slot 0.
+                Forms.Main.sms_poiter_alarm_sended = 19998
+                Forms.Main.sms_alarm_content(19998) = "Alarm Active: Door_Door open"
+                Forms.Main.sms_alarm_content(0) = "Cleared: Door_Door open"
+                Forms.Main.SMS_counter = 2
             End Sub)
-        Assert.True(WaitFor(Function() Forms.Main.ListView4.Items.Count = 1, 20))
-        Assert.Equal("0901" + vbTab + "Alarm Active: Door_Door open", File.ReadAllText(DevicePath("outbox.txt")).Trim())
+        Assert.True(WaitFor(Function() Forms.Main.ListView4.Items.Count = 2, 30))
+        Assert.Equal("0901" + vbTab + "Alarm Active: Door_Door open" + vbLf + "0901" + vbTab + "Cleared: Door_Door open", File.ReadAllText(DevicePath("outbox.txt")).Trim())
         Run(Sub()
                 Assert.Equal("0901", Forms.Main.ListView4.Items(0).SubItems(2).Text)
                 Assert.Matches("^\+CMGS: [0-9]+ OK$", Forms.Main.ListView4.Items(0).SubItems(3).Text)

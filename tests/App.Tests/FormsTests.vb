@@ -21,11 +21,14 @@ Public Class FormsTests
                 Forms.Main.Show()
                 Dim f = Forms.Frm_Sites
                 f.Show()
-                f.TextBox1.Text = "Site B"
-                f.TextBox2.Text = "9"
-                f.ComboBox3.Text = "Enable"
-                f.TextBox3.Text = "kho"
-                f.Button1.PerformClick()
+                For Each id In {"9.5", "300", "9"}
+                    f.TextBox1.Text = "Site B"
+                    f.TextBox2.Text = id
+                    f.ComboBox3.Text = "Enable"
+                    f.TextBox3.Text = "kho"
+                    Assert.Equal(If(id = "9", 0, 1), MessageBoxesOf(Sub() f.Button1.PerformClick()))
+                Next
+                Assert.Equal(1, f.ListView1.Items.Count)
                 f.ListView1.Items(0).Selected = True
                 f.XóaToolStripMenuItem.PerformClick()
                 Assert.Equal(0, Forms.Main.Max_sites)
@@ -36,7 +39,7 @@ Public Class FormsTests
                 Forms.Frm_Sites.Show()
                 Assert.Equal("Site B", Forms.Frm_Sites.get_site_name(9))
             End Sub)
-        Assert.Equal("0/Site B/9/Enable/kho/", File.ReadAllText(ConfigPath("Sites.dat")).Trim())
+        Assert.Equal("1/Site B/9/Enable/kho/", File.ReadAllText(ConfigPath("Sites.dat")).Trim())
     End Sub
 
     <Fact>
@@ -61,6 +64,31 @@ Public Class FormsTests
                 Assert.Equal("Alarm Active", f.ListView1.Items(0).SubItems(5).Text)
             End Sub)
         Assert.Equal("1/Door/Site A/1/Enable/Disconnected/0/AC/Door open/0/", File.ReadAllText(ConfigPath("Devices.dat")).Trim())
+    End Sub
+
+    <Fact>
+    Sub Devices_Add_RefusesATakenPortOrNameAndNoPort_KeepsSlashesOutOfTheFile()
+        Reset(SITE + "2/Site B/8/Enable/kho/" + vbCrLf, DEVICE)
+        Run(Sub()
+                Forms.Main.Show()
+                Dim f = Forms.FrmDevices
+                f.Show()
+                Dim add = Function(name As String, site As String, port As String)
+                              f.TextBox1.Text = name
+                              f.ComboBox1.Text = site
+                              f.ComboBox2.SelectedIndex = f.ComboBox2.Items.IndexOf(port)
+                              f.TextBox3.Text = "open"
+                              Return MessageBoxesOf(Sub() f.Button1.PerformClick())
+                          End Function
+                Assert.Equal(1, add("Window", "Site A", "1"))
+                Assert.Equal(1, add("Door", "Site B", "2"))
+                Assert.Equal(1, add("Window", "Site A", ""))
+                Assert.Equal(1, f.ListView1.Items.Count)
+                Assert.Equal(0, add("A/C", "Site B", "1"))
+                Forms.FrmDevices = Nothing
+                Forms.FrmDevices.Show()
+                Assert.Equal("Site B", Forms.FrmDevices.ListView1.Items(1).SubItems(2).Text)
+            End Sub)
     End Sub
 
     <Fact>

@@ -22,12 +22,12 @@ Public Class StartTests
         Run(Sub()
                 Forms.Main.Show()
                 loopContext.MainForm = Forms.Main
-                Forms.Main.add_alarm_log("Door", "Door open", "1/1/2026", "...")
+                Forms.Main.add_alarm_log("Door", "Humidity 80%", "1/1/2026", "...")
                 Forms.FrmDevices.ListView1.Items(0).SubItems(4).Text = "Disable"
                 Forms.Main.exit_program()
             End Sub)
         Assert.True(MessageLoopEnds(5))
-        Assert.Equal("1%Door%Door open%1/1/2026%...%No%", File.ReadAllText(ConfigPath("history_alarm.dat")).Trim())
+        Assert.Equal("1%Door%Humidity 80%1/1/2026%...%No%", File.ReadAllText(ConfigPath("history_alarm.dat")).Trim())
         Assert.Contains("/1/Disable/", File.ReadAllText(ConfigPath("Devices.dat")))
     End Sub
 

@@ -40,6 +40,26 @@ Module Ui
         host.Invoke(action)
     End Sub
 
+    ''' <summary>
+    ''' Runs steps on the UI thread, closing each MessageBox they open as its OK button would, and
+    ''' returns how many opened.
+    ''' </summary>
+    Function MessageBoxesOf(ByVal steps As Action) As Integer
+        Dim shown = 0
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                    If box IsNot Nothing Then
+                                        shown += 1
+                                        box.Close()
+                                    End If
+                                End Sub
+        closer.Start()
+        steps()
+        closer.Dispose()
+        Return shown
+    End Function
+
     Function MessageLoopEnds(ByVal seconds As Integer) As Boolean
         Return loopThread.Join(seconds * 1000)
     End Function
