@@ -200,7 +200,6 @@ Public Class Main
             While Not _reader.EndOfStream
                 temp_str = _reader.ReadLine()
                 Dim rData() = temp_str.Split("/")
-                Dim myitem As New ListViewItem(rData(0))
                 If Not rData(2) Is Nothing Then
                     ListView1.Items.Add(rData(1))
                     ListView1.Items.Item(count).ImageIndex = 0
@@ -318,18 +317,14 @@ Public Class Main
     ''' byte is 204 or 187 is accepted; anything else clears the input buffer so a partial frame
     ''' cannot join the next read. Exceptions are swallowed, so a bad read just drops the frame.
     ''' </summary>
-    Private Sub SerialPort2_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+    Private Sub SerialPort1_DataReceived(ByVal sender As System.Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim x As Integer = SerialPort1.BytesToRead
-        Dim m_byteswritten As Integer
         ' With x = 0 this makes an empty array, which fails the length check and takes the discard
         ' branch.
         Dim InComingBuffer(x - 1) As Byte
-        Dim aa As Boolean
         Dim i As Integer
-        Dim crc As Integer = 0
-        aa = False
         Try
-            m_byteswritten = SerialPort1.Read(InComingBuffer, 0, x)
+            SerialPort1.Read(InComingBuffer, 0, x)
             If (InComingBuffer.Length = 4) AndAlso ((InComingBuffer(1) = 204) Or (InComingBuffer(1) = 187)) Then
 
                 For i = 0 To 7
@@ -379,8 +374,8 @@ Public Class Main
         Timer2.Enabled = False
 
         Dim myboardid As Integer
-        Dim blink As Boolean
-        blink = My.Settings.master
+        Dim master As Boolean
+        master = My.Settings.master
         refreshalarm.update_alarm()
         refesh_alarm_icon()
         If general_alarm Or general_outsource_alarm Then
@@ -412,7 +407,7 @@ Public Class Main
         ' Only when the master setting is on is one site polled per tick, round-robin over
         ' list_sites(0 .. Max_sites-1); e.g. Max_sites = 3 polls 0, 1, 2, 0. With Max_sites = 0
         ' the pointer stays 0 and list_sites(0) is still polled.
-        If (blink = True) Then
+        If (master = True) Then
             myboardid = list_sites(Me.site_poiter)
             send_request(myboardid)
             System.Threading.Thread.Sleep(100)
@@ -597,10 +592,7 @@ Public Class Main
     ''' the alarm name, the SMS text that may hold one, because the history file uses it.
     ''' </summary>
     Public Function add_alarm_log(ByVal ten_device As String, ByVal Ten_canhbao As String, ByVal start_time As String, ByVal stop_time As String)
-        Dim device_type = ""
-        Dim zoneName As String
         Dim series As Integer
-        Dim node_type As String
         Dim myitem As New ListViewItem
 
         series = Me.ListView2.Items.Count + 1
@@ -611,7 +603,7 @@ Public Class Main
         myitem.SubItems.Add(Ten_canhbao.Replace(",", "").Replace("%", ""))
         myitem.SubItems.Add(start_time.Replace(",", ""))
         myitem.SubItems.Add(stop_time.Replace(",", ""))
-        myitem.SubItems.Add("No".Replace(",", ""))
+        myitem.SubItems.Add("No")
         listv_color()
     End Function
     ''' <summary>
@@ -631,7 +623,6 @@ Public Class Main
     ''' The renumber and save run even if nothing was selected and the removal failed silently.
     ''' </summary>
     Private Sub ClearLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearLogToolStripMenuItem.Click
-        Dim i As Integer = 0
         Dim result As DialogResult
         result = MessageBox.Show("Bạn có đồng ý xóa bỏ không?", "Thông báo", MessageBoxButtons.OKCancel)
         If result = Windows.Forms.DialogResult.Cancel Then
