@@ -5,11 +5,10 @@ Public Class refreshalarm
     ''' site's board update.
     ''' </summary>
     Shared Sub update_alarm()
-        Dim logtime, sitename, devicename, devicename1, alarmname, alarmname1 As String
-        Dim temp_inputdata_in_int16, sitenumber As Integer
+        Dim logtime, sitename, devicename, alarmname As String
+        Dim dev_port, sitenumber As Integer
         Dim sitename_inlistview As String
-        Dim temp_status, temp_status2, mode As String
-        Dim old_conection As Boolean
+        Dim temp_status As String
         ' Taken once so every message and log line from this pass carries the same time.
         logtime = CType(Date.Now, String)
         sitename = Frm_Sites.get_site_name(Main.inputdata(0))
@@ -28,18 +27,18 @@ Public Class refreshalarm
         For i = 0 To FrmDevices.ListView1.Items.Count - 1
             If FrmDevices.ListView1.Items(i).SubItems(2).Text = sitename Then
                 ' Column 3 text is converted implicitly, and non-numeric text throws.
-                temp_inputdata_in_int16 = FrmDevices.ListView1.Items(i).SubItems(3).Text
+                dev_port = FrmDevices.ListView1.Items(i).SubItems(3).Text
                 temp_status = FrmDevices.ListView1.Items(i).SubItems(5).Text
 
                 ' Only inputs 1 to 12 are read. Other input numbers in column 3 are ignored.
-                If (temp_inputdata_in_int16 > 0 And temp_inputdata_in_int16 <= 12) Then
+                If (dev_port > 0 And dev_port <= Main.num_of_input_board) Then
                     ' An input of 0 means alarm and 1 means normal. A row already at "Alarm
                     ' Active" is skipped, so each transition queues one SMS.
-                    If ((temp_status = "Normal" Or temp_status = "Disconnected") And (Main.inputdata(temp_inputdata_in_int16) = 0)) Then
-                        FrmDevices.ListView1.Items(i).SubItems(5).Text = "Alarm Active"
+                    If ((temp_status = Main.alarm_clr Or temp_status = Main.not_connect) And (Main.inputdata(dev_port) = 0)) Then
+                        FrmDevices.ListView1.Items(i).SubItems(5).Text = Main.alarm_act
 
-                        devicename = FrmDevices.get_device_name(sitename, temp_inputdata_in_int16)
-                        alarmname = FrmDevices.get_alarm_name(sitename, temp_inputdata_in_int16)
+                        devicename = FrmDevices.get_device_name(sitename, dev_port)
+                        alarmname = FrmDevices.get_alarm_name(sitename, dev_port)
                         ' A blank device name still changes the status but queues and logs
                         ' nothing.
                         If devicename <> "" Then
@@ -55,16 +54,16 @@ Public Class refreshalarm
                         End If
 
                     Else
-                        If ((temp_status = "Alarm Active" Or temp_status = "Disconnected") And (Main.inputdata(temp_inputdata_in_int16) = 1)) Then
-                            FrmDevices.ListView1.Items(i).SubItems(5).Text = "Normal"
+                        If ((temp_status = Main.alarm_act Or temp_status = Main.not_connect) And (Main.inputdata(dev_port) = 1)) Then
+                            FrmDevices.ListView1.Items(i).SubItems(5).Text = Main.alarm_clr
 
-                            devicename1 = FrmDevices.get_device_name(sitename, temp_inputdata_in_int16)
-                            alarmname1 = FrmDevices.get_alarm_name(sitename, temp_inputdata_in_int16)
-                            If devicename1 <> "" Then
-                                Main.log_alarm_clear(devicename1, logtime)
+                            devicename = FrmDevices.get_device_name(sitename, dev_port)
+                            alarmname = FrmDevices.get_alarm_name(sitename, dev_port)
+                            If devicename <> "" Then
+                                Main.log_alarm_clear(devicename, logtime)
                                 ' Recovery from "Disconnected" logs the clear but sends no SMS.
-                                If temp_status = "Alarm Active" Then
-                                    Main.sms_alarm_content(Main.sms_poiter_alarm_add) = "Cleared: " + devicename1 + "_" + alarmname1 + " " + logtime
+                                If temp_status = Main.alarm_act Then
+                                    Main.sms_alarm_content(Main.sms_poiter_alarm_add) = "Cleared: " + devicename + "_" + alarmname + " " + logtime
                                     Main.SMS_counter += 1
                                     Main.sms_poiter_alarm_add += 1
                                     If (Main.sms_poiter_alarm_add < 19999) = False Then
@@ -76,7 +75,7 @@ Public Class refreshalarm
 
                     End If
                     ' Column 6 holds the inverse of the button input.
-                    If Main.inputbutton(temp_inputdata_in_int16) = 0 Then
+                    If Main.inputbutton(dev_port) = 0 Then
                         FrmDevices.ListView1.Items(i).SubItems(6).Text = "1"
                     Else
                         FrmDevices.ListView1.Items(i).SubItems(6).Text = "0"
@@ -93,7 +92,7 @@ Public Class refreshalarm
             ' devices time out as for a board that does not answer.
             sitenumber = Val(Frm_Sites.get_site_ID(sitename_inlistview))
             If Main.timeout_xboard(sitenumber) = 0 Then
-                FrmDevices.ListView1.Items(i).SubItems(5).Text = "Disconnected"
+                FrmDevices.ListView1.Items(i).SubItems(5).Text = Main.not_connect
             End If
         Next
 
@@ -101,15 +100,14 @@ Public Class refreshalarm
         ' whose column 6 is "0".
         Main.general_alarm = False
         For i = 0 To FrmDevices.ListView1.Items.Count - 1
-            temp_status2 = FrmDevices.ListView1.Items(i).SubItems(4).Text
-            If FrmDevices.ListView1.Items(i).SubItems(5).Text = "Alarm Active" And FrmDevices.ListView1.Items(i).SubItems(6).Text = "0" And temp_status2 = "Enable" Then
+            If FrmDevices.ListView1.Items(i).SubItems(5).Text = Main.alarm_act And FrmDevices.ListView1.Items(i).SubItems(6).Text = "0" And FrmDevices.ListView1.Items(i).SubItems(4).Text = "Enable" Then
                 Main.general_alarm = True
             End If
         Next i
 
         ' Clears indices 0 to 11 only, so input 12 keeps its value until overwritten.
-        Array.Clear(Main.inputbutton, 0, 12)
-        Array.Clear(Main.inputdata, 0, 12)
+        Array.Clear(Main.inputbutton, 0, Main.num_of_input_board)
+        Array.Clear(Main.inputdata, 0, Main.num_of_input_board)
     End Sub
 End Class
 End Namespace
