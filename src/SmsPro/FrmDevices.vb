@@ -18,7 +18,6 @@ Public Class FrmDevices
         Dim dTypes As String
         Dim SMSnotes As String = ""
         Dim dtrun As Boolean = False
-        Dim lsvRow As New ListViewItem
         ' An empty name and the text "0" are both refused.
         If TextBox1.Text = "" Or TextBox1.Text = "0" Then
             MessageBox.Show(" Nhập tên thiết bị")
@@ -126,7 +125,6 @@ Public Class FrmDevices
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim x As Int32 = 0
         Dim mybox As DialogResult
         mybox = MessageBox.Show("Bạn có đồng ý xóa bỏ không?", "Thông báo", MessageBoxButtons.OKCancel)
         If mybox = Windows.Forms.DialogResult.Cancel Then
@@ -171,7 +169,7 @@ Public Class FrmDevices
 
             ' Runs after the enable colouring, so an active alarm shows red even on a disabled
             ' (yellow) row.
-            If ListView1.Items(i).SubItems(5).Text = "Alarm Active" Then
+            If ListView1.Items(i).SubItems(5).Text = Main.alarm_act Then
                 ListView1.Items(i).BackColor = Color.Red
             End If
         Next
@@ -242,12 +240,12 @@ Public Class FrmDevices
         Dim lsvRow As New ListViewItem
 
         For Each item As ListViewItem In Me.ListView1.Items
-            If CStr(item.SubItems(2).Text) = CStr(Sites) And CStr(item.SubItems(3).Text) = portID.ToString Then
+            If item.SubItems(2).Text = Sites And item.SubItems(3).Text = portID.ToString Then
                 Beep()
                 MessageBox.Show("Trùng ID:")
                 Return adddevice
             End If
-            If CStr(item.SubItems(1).Text) = CStr(DeviceName) Then
+            If item.SubItems(1).Text = DeviceName Then
                 Beep()
                 MessageBox.Show("Trùng Tên Node:")
                 Return adddevice
@@ -282,11 +280,11 @@ Public Class FrmDevices
     ''' Matches site (column 2) and port (column 3) and returns the name of the first such row, or
     ''' "" when none matches.
     ''' </summary>
-    Function get_device_name(device As String, ByVal dev_port As Integer)
+    Function get_device_name(sitename As String, ByVal dev_port As Integer)
         For i = 0 To Me.ListView1.Items.Count - 1
-            If CStr(ListView1.Items(i).SubItems(2).Text) = CStr(device) Then
-                If CStr(ListView1.Items(i).SubItems(3).Text) = CStr(dev_port.ToString) Then
-                    Return CStr(ListView1.Items(i).SubItems(1).Text)
+            If ListView1.Items(i).SubItems(2).Text = sitename Then
+                If ListView1.Items(i).SubItems(3).Text = dev_port.ToString Then
+                    Return ListView1.Items(i).SubItems(1).Text
                 End If
             End If
         Next i
@@ -296,11 +294,11 @@ Public Class FrmDevices
     ''' <summary>
     ''' Same site-and-port match, but returns the SMS alarm text from column 8, or "".
     ''' </summary>
-    Function get_alarm_name(device As String, ByVal dev_port As Integer)
+    Function get_alarm_name(sitename As String, ByVal dev_port As Integer)
         For i = 0 To Me.ListView1.Items.Count - 1
-            If CStr(ListView1.Items(i).SubItems(2).Text) = CStr(device) Then
-                If CStr(ListView1.Items(i).SubItems(3).Text) = CStr(dev_port.ToString) Then
-                    Return CStr(ListView1.Items(i).SubItems(8).Text)
+            If ListView1.Items(i).SubItems(2).Text = sitename Then
+                If ListView1.Items(i).SubItems(3).Text = dev_port.ToString Then
+                    Return ListView1.Items(i).SubItems(8).Text
                 End If
             End If
         Next i
@@ -311,8 +309,8 @@ Public Class FrmDevices
         ' Matches column 10 against the IP and returns the name of the first such row, or "". A row
         ' without column 10 (adddevice writes none) matches nothing.
         For i = 0 To Me.ListView1.Items.Count - 1
-            If ListView1.Items(i).SubItems.Count > 10 AndAlso CStr(ListView1.Items(i).SubItems(10).Text) = CStr(ip_device) Then
-                Return CStr(ListView1.Items(i).SubItems(1).Text)
+            If ListView1.Items(i).SubItems.Count > 10 AndAlso ListView1.Items(i).SubItems(10).Text = ip_device Then
+                Return ListView1.Items(i).SubItems(1).Text
             End If
         Next i
         Return ""
