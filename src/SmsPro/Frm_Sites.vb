@@ -81,7 +81,6 @@ Public Class Frm_Sites
             MessageBox.Show("Yêu cầu nhập tên Node")
         Else
             nodename = TextBox1.Text
-            nodeID = TextBox2.Text
             nodetype = ComboBox3.Text
             note = TextBox3.Text
             AddSite(nodename, nodeID, nodetype, note)
@@ -111,8 +110,6 @@ Public Class Frm_Sites
         xoadong()
     End Sub
     Private Sub xoadong()
-        Dim idd As Integer = 0
-
         ' Renumbering, saving and the icon refresh below also run after Cancel.
         Dim thongbao As DialogResult = MessageBox.Show("Bạn có đồng ý xóa bỏ không?", "Thông báo", MessageBoxButtons.OKCancel)
         If thongbao = DialogResult.Cancel Then
@@ -159,7 +156,6 @@ Public Class Frm_Sites
 
     Private Sub ListView1_MouseUp(sender As Object, e As MouseEventArgs) Handles ListView1.MouseUp
         If (e.Button = MouseButtons.Right) Then
-            Dim lvInf As ListViewHitTestInfo = ListView1.HitTest(e.Location)
             ' The menu opens only when a row is selected, so the Enable and Disable handlers have
             ' SelectedItems(0).
             If (ListView1.SelectedItems.Count > 0) Then

@@ -21,7 +21,6 @@ Public Class PriorityAlarmTable
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim i, j As Integer
         Dim flag As Boolean = False
-        Dim temp_item As New ListViewItem
         j = ListView1.Items.Count
 
         For i = 0 To ListView1.Items.Count - 1
@@ -40,7 +39,6 @@ Public Class PriorityAlarmTable
             ListView1.Items(j).SubItems.Add(TextBox1.Text)
             ListView1.Items(j).SubItems.Add(TextBox2.Text)
             ListView1.Items(j).SubItems.Add("")
-            j = j + 1
             TextBox1.Text = ""
             TextBox2.Text = ""
         End If
@@ -83,7 +81,6 @@ Public Class PriorityAlarmTable
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim j As Integer = 0
         Dim kq As DialogResult
         kq = MessageBox.Show("Bạn có đồng ý xóa bỏ không?", "Thông báo", MessageBoxButtons.OKCancel)
         If kq = System.Windows.Forms.DialogResult.Cancel Then
