@@ -31,14 +31,12 @@ namespace SmsPro
             int max = msg_val.Length;
             int ascii;
             char char_code;
-            String next_char = "";
             String msg_real = "";
 
             for (int i = 0; i < max; i++)
             {
-                next_char = msg_val.Substring(i, 1);
-                char_code = Convert.ToChar(next_char);
-                ascii = Convert.ToInt32(char_code);
+                char_code = msg_val[i];
+                ascii = char_code;
 
                 switch (ascii)
                 {
@@ -144,10 +142,7 @@ namespace SmsPro
                 WebRequest req = WebRequest.Create(url);
                 using (WebResponse resp = req.GetResponse())
                 using (StreamReader finalStream = new StreamReader(resp.GetResponseStream()))
-                {
-                    string res = finalStream.ReadToEnd();
-                    return res;
-                }
+                    return finalStream.ReadToEnd();
             }
             else
             {
@@ -157,10 +152,7 @@ namespace SmsPro
                 req.Proxy = proxyObject;
                 using (WebResponse resp = req.GetResponse())
                 using (StreamReader finalStream = new StreamReader(resp.GetResponseStream()))
-                {
-                    string res = finalStream.ReadToEnd();
-                    return res;
-                }
+                    return finalStream.ReadToEnd();
             }
         }
         #endregion
